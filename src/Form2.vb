@@ -11,8 +11,7 @@ Public Class Form2
     Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
         Dim sCmd As String
         Dim row As Integer
-        Dim filename As String = Nothing
-        Dim filename2 As String
+        Dim filename As String
 
         If DataGridView1.CurrentCell Is Nothing Then
             Return
@@ -31,11 +30,8 @@ Public Class Form2
             mciSendString(sCmd, Nothing, 0, IntPtr.Zero)
         End If
 
-        filename2 = Form1.Label6.Text
-
-
         ' Label6 must end with a path separator, and the quotes keep spaces in the path intact.
-        sCmd = "open """ & filename2 & filename & """ alias " & aliasName
+        sCmd = "open """ & Form1.Label6.Text & filename & """ alias " & aliasName
         ' A nonzero result is an MCI error, and Form1 is then left unchanged.
         If mciSendString(sCmd, Nothing, 0, IntPtr.Zero) Then
             Return
